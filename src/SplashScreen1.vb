@@ -1,0 +1,36 @@
+Public NotInheritable Class SplashScreen1
+
+    Public splashText As String = ""
+
+    Private Event splashTextUpdated()
+    Sub SplashScreenTextUpdate(ByVal thisSpalshText As String)
+        splashText = thisSpalshText
+        RaiseEvent splashTextUpdated()
+
+    End Sub
+
+    Private Sub showNowTransferring() Handles Me.splashTextUpdated
+        If lbl_SplashLoadingItem.InvokeRequired Then
+
+            ' Re-runs itself on the form's thread so a loader thread can update the label.
+            Me.Invoke(New ChangeLoadingNowLabel(AddressOf showNowTransferring))
+
+        Else
+            lbl_SplashLoadingItem.Text = splashText
+            lbl_SplashLoadingItem.Refresh()
+        End If
+    End Sub
+
+    Private processDraw As Boolean = True
+
+    Private Sub SplashScreen1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Dim splashVersion As Double
+        splashVersion = My.Application.Info.Version.Major + (My.Application.Info.Version.MajorRevision / 10) + (My.Application.Info.Version.Build / 100) + (My.Application.Info.Version.Revision / 1000)
+        Dim splashTime As System.Version = My.Application.Info.Version
+        Version.Text = "Version " & splashVersion
+        Copyright.Text = My.Application.Info.Copyright
+    End Sub
+
+    Private Delegate Sub ChangeLoadingNowLabel()
+
+End Class
