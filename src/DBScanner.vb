@@ -119,7 +119,7 @@ Public Class DBScanner
     ''' Under an hour gives "m:ss", otherwise "h:mm:ss". For example 185,000 gives "3:05" and
     ''' 3,725,000 gives "1:02:05".
     ''' </summary>
-    Private Function getTime(ByVal millis As Long) As String
+    Public Shared Function getTime(ByVal millis As Long) As String
         Dim minutes As String = ""
         Dim hours As Integer = 0
         Dim ok As Integer = millis \ 60000

@@ -22,6 +22,7 @@ Partial Public Class PodRip
     Friend WithEvents Button2 As System.Windows.Forms.Button
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents OptionsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TranslateToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ofd_FindiTunesLibXML As System.Windows.Forms.OpenFileDialog
     Friend WithEvents Panel2 As System.Windows.Forms.Panel
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
@@ -266,6 +267,40 @@ Partial Public Class PodRip
         End If
     End Sub
 
+    Private Sub ListView2_ItemActivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListView2.ItemActivate
+        PreparePlayerListInTrackPreview()
+    End Sub
+
+    Private Sub btn_PlayPause_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn_PlayPause.MouseEnter
+        btn_PlayPause.Image = My.Resources.Resources.Preview2
+    End Sub
+    Private Sub btn_PlayPause_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn_PlayPause.MouseLeave
+        btn_PlayPause.Image = My.Resources.Resources.Preview1
+    End Sub
+    Private Sub btn_PlayPause_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btn_PlayPause.MouseDown
+        btn_PlayPause.Image = My.Resources.Resources.Preview3
+    End Sub
+
+    Private Sub btn_NextTrack_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn_NextTrack.MouseEnter
+        btn_NextTrack.Image = My.Resources.Resources.FastForward2
+    End Sub
+    Private Sub btn_NextTrack_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn_NextTrack.MouseLeave
+        btn_NextTrack.Image = My.Resources.Resources.FastForward1
+    End Sub
+    Private Sub btn_NextTrack_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btn_NextTrack.MouseDown
+        btn_NextTrack.Image = My.Resources.Resources.FastForward3
+    End Sub
+
+    Private Sub btn_PreviousTrack_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn_PreviousTrack.MouseEnter
+        btn_PreviousTrack.Image = My.Resources.Resources.rewind2
+    End Sub
+    Private Sub btn_PreviousTrack_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn_PreviousTrack.MouseLeave
+        btn_PreviousTrack.Image = My.Resources.Resources.rewind1
+    End Sub
+    Private Sub btn_PreviousTrack_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btn_PreviousTrack.MouseDown
+        btn_PreviousTrack.Image = My.Resources.Resources.rewind3
+    End Sub
+
 #End Region
 
 
@@ -275,7 +310,14 @@ Partial Public Class PodRip
         ' The selected node's text also becomes the playlist name used by btn_Transfer_Click.
         TextBox5.Text = TreeView1.SelectedNode.Text
         showLists.expandPlaylist()
-        ListView2Search()
+        Search_Specific_Text()
+    End Sub
+
+    Private Sub TreeView1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TreeView1.Click
+        ' A click on the node already selected raises no AfterSelect: its tracks are shown again.
+        If TreeView1.SelectedNode IsNot Nothing Then
+            TabControl1.SelectTab(tab_Songs)
+        End If
     End Sub
 
 #End Region
@@ -286,6 +328,123 @@ Partial Public Class PodRip
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         ' Each tick runs one step of the device drive scan.
         Me.podFinder.driveScan_iterate()
+    End Sub
+
+    ''' <summary>
+    ''' A disk-mode iPod was found at ipod1.driveLetter: its capacity is shown, its database read,
+    ''' and the connect check watches for the unplug.
+    ''' </summary>
+    Private Sub podFinder_iPodFound() Handles podFinder.iPodFound
+        podFinder.getPodInfo()
+        If My.Settings.enableDiskModeHijacking Then
+            podFinder.setDiskUse_Enabled()
+        End If
+        readDBscanner()
+        timer_iPodConnectCheck.Start()
+    End Sub
+
+    ''' <summary>
+    ''' Reads the connected device's database: the iPhone OS 3 copies with the SQLite parser, an
+    ''' iTunesDB with DBScanner. Each raises its completion event when done.
+    ''' </summary>
+    Private Sub readDBscanner()
+        dontProcFunc = False
+        Try
+            If isIphone3type Then
+                sqlDBParser = New sqliteDBParser
+                sqlDBParser.Parse()
+            Else
+                dbScan = New DBScanner
+                dbScan.Scan()
+            End If
+        Catch ex As Exception
+            EventLogger.WriteEvent("!!iPod Database Read Error!! - " & ex.ToString)
+            ErrorDialog1.Show()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Fills the Summary, the playlist tree and the Playlist Transfer list once the device's
+    ''' database has been read.
+    ''' </summary>
+    Private Sub dbScan_OnDBScanComplete() Handles dbScan.OnDBScanComplete, sqlDBParser.OnDBParseComplete
+        If Me.InvokeRequired Then
+            Me.Invoke(New newInitCallBack(AddressOf dbScan_OnDBScanComplete))
+            Exit Sub
+        End If
+        lbl_iPodName.Text = ipod1.ipodName
+        lbl_totalTrackCount.Text = ipod1.totalSongCount
+        lbl_iPod_Playlists.Text = ipod1.totalPlayListCount
+        If iPodIsIPhone Then
+            PictureBox1.Image = My.Resources.iPhoneRender
+        Else
+            PictureBox1.Image = My.Resources.iPodRender1
+        End If
+        If My.Settings.checkItunesForExistingTracks Then
+            Dim myXMLReader As New iTunesXMLreader
+            myXMLReader.setTracksExistLocally()
+        End If
+        showLists.createPlaylistTree()
+        fillPlaylistTransferList()
+        btn_Transfer.Visible = True
+        lbl_CheckedTracksInfo.Visible = True
+        lbl_TracksChecked.Visible = True
+        lbl_tracksTimeSize.Visible = True
+        TextBox5.Visible = True
+        Label6.Visible = True
+        If TreeView1.Nodes.Count > 0 Then
+            ' Selecting the master list shows its tracks on the track tab.
+            TreeView1.SelectedNode = TreeView1.Nodes(0)
+        End If
+        TabControl1.SelectTab(tab_Summary)
+    End Sub
+
+    ''' <summary>
+    ''' One row a playlist: name, tracks already in iTunes / all tracks, time and size.
+    ''' </summary>
+    Private Sub fillPlaylistTransferList()
+        list_iPodPlaylists.Items.Clear()
+        checkBox_AllPlaylists.Checked = True
+        For Each thisPlaylist As PodPlaylist In ipod1.playlists
+            thisPlaylist.tracks = TransferSongs.getPodTracksFromPlaylistIDs(thisPlaylist)
+            thisPlaylist.NumberOfTracksIniTunes = 0
+            thisPlaylist.totalSize = 0
+            thisPlaylist.totalTimeInSeconds = 0
+            For Each track As PodMusicTrack In thisPlaylist.tracks
+                If track.isAlreadyOnPC Then
+                    thisPlaylist.NumberOfTracksIniTunes = thisPlaylist.NumberOfTracksIniTunes + 1
+                End If
+                thisPlaylist.totalSize = thisPlaylist.totalSize + track.Size
+                thisPlaylist.totalTimeInSeconds = thisPlaylist.totalTimeInSeconds + track.timeInSeconds
+            Next
+            thisPlaylist.totalTime = millisToTime(thisPlaylist.totalTimeInSeconds * 1000)
+            Dim playlistItem As New ListViewItem(thisPlaylist.Name)
+            playlistItem.SubItems.Add(thisPlaylist.NumberOfTracksIniTunes & " / " & thisPlaylist.tracks.Length)
+            playlistItem.SubItems.Add(thisPlaylist.totalTime)
+            playlistItem.SubItems.Add(Math.Round(thisPlaylist.totalSize / 1000, 1) & " MB")
+            playlistItem.Tag = thisPlaylist
+            playlistItem.Checked = checkBox_AllPlaylists.Checked
+            list_iPodPlaylists.Items.Add(playlistItem)
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' The hard-disk figures come from the drive code of getPodInfo.
+    ''' </summary>
+    Private Sub getHardDiskCapacity()
+        podFinder.getPodInfo()
+    End Sub
+
+    Private Sub FindAndScanIPodToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FindAndScanIPodToolStripMenuItem.Click
+        podFinder.startScan()
+    End Sub
+
+    Private Sub ReadITunesDBToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ReadITunesDBToolStripMenuItem.Click
+        readDBscanner()
+    End Sub
+
+    Private Sub ShowPlaylistsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ShowPlaylistsToolStripMenuItem.Click
+        showLists.createPlaylistTree()
     End Sub
 
 #End Region
@@ -386,6 +545,18 @@ Partial Public Class PodRip
         songtransfer = New TransferSongs()
         songtransfer.AutoTransferSongs()
     End Sub
+    Private Sub btn_AutoTransfer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_AutoTransfer.Click
+        autoTransferStart()
+    End Sub
+    Private Sub btn_AutoTransfer_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn_AutoTransfer.MouseEnter
+        btn_AutoTransfer.Image = My.Resources.Resources.autoTransferBtn2
+    End Sub
+    Private Sub btn_AutoTransfer_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn_AutoTransfer.MouseLeave
+        btn_AutoTransfer.Image = My.Resources.Resources.autoTransferBtn
+    End Sub
+    Private Sub btn_AutoTransfer_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btn_AutoTransfer.MouseDown
+        btn_AutoTransfer.Image = My.Resources.Resources.autoTransferBtn3
+    End Sub
     Private Sub btn_Transfer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Transfer.Click
         ' With no checked tracks, only a message is shown and nothing is copied.
         If (ListView2.CheckedItems.Count = 0) Then
@@ -461,6 +632,27 @@ Partial Public Class PodRip
         If (System.IO.Directory.Exists(appDirectory) = False) Then
             ' CreateDirectory also creates any missing parent folders.
             System.IO.Directory.CreateDirectory(appDirectory)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Sets up the temp folder and iTunes, then starts looking for a disk-mode iPod (drive scan) and
+    ''' for an iPhone (USB).
+    ''' </summary>
+    Private Sub PodRip_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+        setAppDirectory()
+        GlobalVars.initiateGlobalVars()
+        showLists = New ShowPlaylists
+        podFinder = New PodSearch()
+        podFinder.startScan()
+        findiPhone = New iPhoneImporter()
+        findiPhone.Initialize()
+        getHardDiskCapacity()
+    End Sub
+
+    Private Sub PodRip_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
+        If My.Settings.b_showQuickRefOnStart Then
+            QuickReference.Show()
         End If
     End Sub
 

@@ -104,10 +104,96 @@ Partial Public Class PodRip
         lbl_tracksTimeSize.Text = ListView2.Items.Count & " tracks,  " & millisToTime(totaltimesearchpage) & " total time,  " & Math.Round(showTotalSize / 1000, 1) & " MB"
         lbl_CheckedTracksInfo.Text = "( " & ListView2.CheckedItems.Count & " tracks / " & millisToTime(totaltimeinmilliseconds) & " total time / " & Math.Round(totalCheckedSize / 1000, 1) & " MB )"
     End Sub
+
+    Private Sub tbox_Search_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles tbox_Search.TextChanged
+        ' Each key press starts the pause count again.
+        search_CheckCounter = 0
+        timer_SearchText.Start()
+    End Sub
+
+    Private Sub showCheckBoxes_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles checkBox_Music.CheckedChanged, checkBox_Video.CheckedChanged, checkBox_Transfered.CheckedChanged, checkBox_inItunes.CheckedChanged, checkBox_Protected.CheckedChanged, checkBox_Unprotected.CheckedChanged
+        ' The designer sets these boxes before any device is read; there is no list to filter then.
+        If Not showAllItems_MusicAndVideos AndAlso GlobalVars.iPodisLoaded Then
+            Search_Specific_Text()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Checks or unchecks every row shown as the box says, then shows the playlist's tracks again
+    ''' for the search text (all of them when it is empty).
+    ''' </summary>
+    Private Sub checkBox_checkAll_CheckedChanged() Handles checkBox_checkAll.CheckedChanged
+        If userSelectedAll Then
+            Exit Sub
+        End If
+        For a = 0 To ListView2.Items.Count - 1
+            ListView2.Items(a).Tag.isChecked = checkBox_checkAll.Checked
+        Next
+        If checkBox_checkAll.Checked Then
+            checkBox_checkAll.Text = "Uncheck All Tracks Currently Shown"
+        Else
+            checkBox_checkAll.Text = "Check All Tracks Currently Shown"
+        End If
+        Search_Specific_Text()
+    End Sub
+
+    Private Function millisToTime(ByVal millis As Long) As String
+        Return DBScanner.getTime(millis)
+    End Function
 #End Region
 #End Region
 
+#Region "Sort Track List"
+    ''' <summary>
+    ''' Sorts by the clicked column, the other way round on a second click. The number, time, size
+    ''' and play count columns sort by their hidden zero-padded copies, so they sort numerically.
+    ''' </summary>
+    Private Sub ListView2_ColumnClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs) Handles ListView2.ColumnClick
+        If ListView2.Columns(e.Column) Is lastSortColumn AndAlso currentSortOrder = SortOrder.Ascending Then
+            currentSortOrder = SortOrder.Descending
+        Else
+            currentSortOrder = SortOrder.Ascending
+        End If
+        lastSortColumn = ListView2.Columns(e.Column)
+        Select Case e.Column
+            Case col_ItemNum.Index
+                sortColumnIndex = col_hiddenNum.Index
+            Case columnTime.Index
+                sortColumnIndex = col_hiddenTime.Index
+            Case col_Size.Index
+                sortColumnIndex = col_hiddenSize.Index
+            Case col_PlayCount.Index
+                sortColumnIndex = col_hiddenPlaycount.Index
+            Case Else
+                sortColumnIndex = e.Column
+        End Select
+        ListView2.ListViewItemSorter = New ListViewComparer(sortColumnIndex, currentSortOrder)
+        ListView2.Sort()
+    End Sub
+#End Region
+
 #Region "iPhone Apps"
+    ''' <summary>
+    ''' The Video Preview tab lists the device's videos the first time it is opened.
+    ''' </summary>
+    Private Sub TabControl1_Selecting(ByVal sender As Object, ByVal e As System.Windows.Forms.TabControlCancelEventArgs) Handles TabControl1.Selecting
+        If e.TabPage Is tab_VideoPreview AndAlso GlobalVars.iPodisLoaded AndAlso Not isShowingVideo Then
+            isShowingVideo = True
+            listView_VideoPreview.Items.Clear()
+            For Each track As PodMusicTrack In GlobalVars.ipod1.musicLib
+                If track.isVideo Then
+                    Dim videoItem As New ListViewItem(CStr(listView_VideoPreview.Items.Count + 1))
+                    videoItem.SubItems.Add(track.Name)
+                    videoItem.SubItems.Add(track.Artist)
+                    videoItem.SubItems.Add(track.Time)
+                    videoItem.SubItems.Add(Math.Round(track.Size / 1000, 1))
+                    videoItem.Tag = track
+                    listView_VideoPreview.Items.Add(videoItem)
+                End If
+            Next
+        End If
+    End Sub
+
     Private Sub listView_VideoPreview_ItemActivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles listView_VideoPreview.ItemActivate
         'If something has been selected then that video is previewed inside of the 
         ' the application in the Video Preview tab of the TabControl included in the the application
@@ -137,18 +223,18 @@ Partial Public Class PodRip
             If didCopy Then
                 ' Music goes to the audio preview. Protected videos are never previewed.
                 If currentVideo.isMusic = True Then
-                    selectFilePreview(GlobalVars.appDirectory + "tempTrk" + fileExtension)
+                    setupPlayer(GlobalVars.appDirectory + "tempTrk" + fileExtension)
                 ElseIf Not currentVideo.isProtected Then
-                    selectFilePreviewIphone(GlobalVars.appDirectory + "tempTrk" + fileExtension)
+                    setupQtPlugin3(GlobalVars.appDirectory + "tempTrk" + fileExtension)
                 End If
             End If
 
         Else
             'show the regular video preview if file isnt iPhone file
             If currentVideo.isMusic = True Then
-                selectFilePreview(GlobalVars.ipod1.driveLetter & currentVideo.FileSource.Replace(":", "\"))
+                setupPlayer(GlobalVars.ipod1.driveLetter & currentVideo.FileSource.Replace(":", "\"))
             ElseIf Not currentVideo.isProtected Then
-                selectFilePreviewIphone(GlobalVars.ipod1.driveLetter & currentVideo.FileSource.Replace(":", "\"))
+                setupQtPlugin3(GlobalVars.ipod1.driveLetter & currentVideo.FileSource.Replace(":", "\"))
                 TabControl1.SelectTab(tab_VideoPreview)
             End If
         End If
@@ -168,7 +254,7 @@ Partial Public Class PodRip
         If System.IO.File.Exists(GlobalVars.ipod1.driveLetter & "\iPod_Control\iTunes\iTunesDB") = False Then
             GlobalVars.drivesConnected = 0
             timer_iPodConnectCheck.Stop()
-            RaiseEvent iPodDisconnectedEvent()
+            RaiseEvent iPodDisconnected()
         End If
         Try
             ' This runs on every tick so the summary follows single check changes. Errors are
@@ -200,8 +286,7 @@ Partial Public Class PodRip
             End If
         End If
     End Sub
-    Private Event iPodDisconnectedEvent As iPodDisconnectedHandler
-    Private Sub removePod2() Handles Me.iPodDisconnectedEvent
+    Private Sub removePod2() Handles Me.iPodDisconnected
         GlobalVars.EventLogger.WriteEvent("iPodHasBeenDisconnected")
         dontProcFunc = True
         ' The reset runs only if a device was loaded.
@@ -210,6 +295,7 @@ Partial Public Class PodRip
             TabControl1.SelectTab(tab_Summary)
             fullListOnPC = False
             GlobalVars.iPodIsIPhone = False
+            isIPhoneIsConnected = False
             GlobalVars.isIphone3type = False
             ListView2.Items.Clear()
             isShowingVideo = False
@@ -436,6 +522,12 @@ Partial Public Class PodRip
 
 #Region "Handles Check And Uncheck Of Selected Songs In ListView"
 
+    Private Sub checkBox_AllPlaylists_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles checkBox_AllPlaylists.CheckedChanged
+        For Each playlistItem As ListViewItem In list_iPodPlaylists.Items
+            playlistItem.Checked = checkBox_AllPlaylists.Checked
+        Next
+    End Sub
+
 
     Private Sub CheckorUnCheckSelectedTracks(ByVal sender As Object, ByVal e As ToolStripItemClickedEventArgs) Handles ListView2RightClickMenu.ItemClicked
         ' Menu items are matched by Name, so renaming checkSelected or unCheckSelected changes the
@@ -491,7 +583,7 @@ Partial Public Class PodRip
         DLG_Prefs.ShowDialog()
     End Sub
 
-    Private Sub TranslateToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TranslateToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles TranslateToolStripMenuItem.Click
         Translate.Show()
     End Sub
 
@@ -521,6 +613,14 @@ Partial Public Class PodRip
 
     Private Sub EnterRegistrationCodeToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles EnterRegistrationCodeToolStripMenuItem.Click
         DLG_RegisterNow.showWithoutTimer()
+    End Sub
+
+    ''' <summary>
+    ''' The key scheme is not part of this code, so no key is recognised here; a recognised key
+    ''' would go on to regPodToPCNow.
+    ''' </summary>
+    Private Sub Button1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button1.Click
+        lbl_regKeyError.Visible = True
     End Sub
 
     Public Sub regPodToPCNow()
@@ -554,12 +654,14 @@ Partial Public Class PodRip
         Select Case e.eventID
             Case QTOLibrary.QTEventIDsEnum.qtEventMovieDidEnd
                 ' Only the movie-end event is handled.
-                AxQTControl3_StoppedLoading()
+                Playerskip_NextTrack()
         End Select
 
     End Sub
 
     Private Delegate Sub handleRemovePodDels()
+    Private Delegate Sub connectiPhoneEventHandler()
+    Private Delegate Sub newInitCallBack()
     Private Delegate Sub iPodDisconnectedHandler()
     Public Delegate Sub RegisterPodToPCEventHandler()
     Private Delegate Sub uiUpdateDelegate1()

@@ -141,6 +141,7 @@ Partial Class PodRip
         Me.SelectAllToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.UncheckAllShownToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.OptionsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.TranslateToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.HelpToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem
         Me.ShowEventLoggerToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.WelcomeScreenToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
@@ -1680,7 +1681,7 @@ Partial Class PodRip
         '
         'EditToolStripMenuItem
         '
-        Me.EditToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.SelectAllToolStripMenuItem, Me.UncheckAllShownToolStripMenuItem, Me.OptionsToolStripMenuItem})
+        Me.EditToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.SelectAllToolStripMenuItem, Me.UncheckAllShownToolStripMenuItem, Me.OptionsToolStripMenuItem, Me.TranslateToolStripMenuItem})
         Me.EditToolStripMenuItem.Name = "EditToolStripMenuItem"
         Me.EditToolStripMenuItem.Size = New System.Drawing.Size(39, 20)
         Me.EditToolStripMenuItem.Text = "Edit"
@@ -1702,6 +1703,12 @@ Partial Class PodRip
         Me.OptionsToolStripMenuItem.Name = "OptionsToolStripMenuItem"
         Me.OptionsToolStripMenuItem.Size = New System.Drawing.Size(176, 22)
         Me.OptionsToolStripMenuItem.Text = "Options"
+        '
+        'TranslateToolStripMenuItem
+        '
+        Me.TranslateToolStripMenuItem.Name = "TranslateToolStripMenuItem"
+        Me.TranslateToolStripMenuItem.Size = New System.Drawing.Size(176, 22)
+        Me.TranslateToolStripMenuItem.Text = "Language"
         '
         'HelpToolStripMenuItem1
         '

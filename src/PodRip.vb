@@ -206,12 +206,44 @@ Partial Public Class PodRip
     ''' </summary>
     Private loadAttempts As Integer
     Private shuttingDown As Boolean = False
+    ''' <summary>
+    ''' Set once an iPhone's connect has been handled, so repeated connect notices are skipped until
+    ''' removePod2 clears it.
+    ''' </summary>
+    Private isIPhoneIsConnected As Boolean = False
+    Private isWaitingToReturnToPodDashboard As Boolean = False
+    ''' <summary>
+    ''' The tracks the preview buttons step through, in ListView2's order when play was pressed.
+    ''' </summary>
+    Private currentTrackList As PodMusicTrack()
+    Private currentTrackListIndex As Integer = 0
+    ''' <summary>
+    ''' Set by removePod2 so later disconnect notices are ignored; readDBscanner clears it for the
+    ''' next device.
+    ''' </summary>
+    Private dontProcFunc As Boolean = False
+    Private fullListOnPC As Boolean = False
+    ''' <summary>
+    ''' Set once the Video Preview list has been filled for the connected device.
+    ''' </summary>
+    Private isShowingVideo As Boolean = False
+    Private search_CheckCounter As Integer = 0
+    ''' <summary>
+    ''' While set, changing the Show: check boxes does not filter the list again.
+    ''' </summary>
+    Private showAllItems_MusicAndVideos As Boolean = False
+    ''' <summary>
+    ''' While set, checkBox_checkAll changes without checking or unchecking the rows; the menus
+    ''' that check all rows set it.
+    ''' </summary>
+    Private userSelectedAll As Boolean = False
+    Private clickCount As Integer = 0
 
     ''' <summary>
     ''' Being Private, this event can only be raised and handled inside this class. RegisterPodToPC
     ''' below is Public, so other classes can subscribe to it.
     ''' </summary>
-    Private Event iPodDisconnected As iPodDisconnectedEventHandler
+    Private Event iPodDisconnected As iPodDisconnectedHandler
     Public Event RegisterPodToPC As RegisterPodToPCEventHandler
 
     ''' <summary>

@@ -398,7 +398,7 @@ Public Class TransferSongs
     ''' This keeps musicLib order, not playlist order. An entry listed twice in the playlist is
     ''' added once.
     ''' </summary>
-    Private Function getPodTracksFromPlaylistIDs(ByRef playlistSelected As PodPlaylist) As PodMusicTrack()
+    Public Shared Function getPodTracksFromPlaylistIDs(ByRef playlistSelected As PodPlaylist) As PodMusicTrack()
         Dim retVal As New ArrayList
         If isIphone3type = False Then
             For mainCounter As Integer = 0 To ipod1.musicLib.Length - 1 'this is the track we are are testing if its part of the playlist, cicle through all the iPod songs

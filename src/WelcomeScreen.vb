@@ -20,7 +20,7 @@ Public Class WelcomeScreen
     End Sub
 
     Private Sub LinkLabel1_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
-        launchWebsite("http://support.apple.com/kb/HT1363")
+        PodRip.launchWebsite("http://support.apple.com/kb/HT1363")
     End Sub
 
 End Class
