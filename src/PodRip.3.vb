@@ -70,7 +70,7 @@ Partial Public Class PodRip
 
                 countItems = countItems + 1
                 Dim aListView As ListViewItem
-                aListView = CType(fullList.Items(i).Clone, ListViewItem)
+                aListView = copyOfRow(fullList.Items(i))
                 aListView.Text = countItems 'necessary because playlist number may not be sequential
                 showTotalTimeInSeconds = showTotalTimeInSeconds + track.timeInSeconds
                 showTotalSize = showTotalSize + track.Size
@@ -104,6 +104,21 @@ Partial Public Class PodRip
         lbl_tracksTimeSize.Text = ListView2.Items.Count & " tracks,  " & millisToTime(totaltimesearchpage) & " total time,  " & Math.Round(showTotalSize / 1000, 1) & " MB"
         lbl_CheckedTracksInfo.Text = "( " & ListView2.CheckedItems.Count & " tracks / " & millisToTime(totaltimeinmilliseconds) & " total time / " & Math.Round(totalCheckedSize / 1000, 1) & " MB )"
     End Sub
+
+    ''' <summary>
+    ''' A copy of a fullList row for ListView2. Mono's ListViewItem.Clone leaves the copy's sub-items
+    ''' tied to the original row, and ListView2 then draws none of them.
+    ''' </summary>
+    Private Function copyOfRow(ByVal row As ListViewItem) As ListViewItem
+        Dim texts(row.SubItems.Count - 1) As String
+        For i = 0 To texts.Length - 1
+            texts(i) = row.SubItems(i).Text
+        Next
+        Dim copy As New ListViewItem(texts, row.ImageIndex)
+        copy.Tag = row.Tag
+        copy.Checked = row.Checked
+        Return copy
+    End Function
 
     Private Sub tbox_Search_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles tbox_Search.TextChanged
         ' Each key press starts the pause count again.

@@ -19,10 +19,14 @@ Namespace PodPhone2
         Private currentDirectory As String = "/"
         Private watcher As System.Threading.Timer
 
+        ''' <summary>
+        ''' The first look at the folder comes after three seconds, as a device plugged in at start
+        ''' is reported once the program's window is up.
+        ''' </summary>
         Public Sub New(ByVal connected As ConnectEventHandler, ByVal disconnected As ConnectEventHandler)
             onConnected = connected
             onDisconnected = disconnected
-            watcher = New System.Threading.Timer(AddressOf checkDevice, Nothing, 0, 1000)
+            watcher = New System.Threading.Timer(AddressOf checkDevice, Nothing, 3000, 1000)
         End Sub
 
         Private Sub checkDevice(ByVal state As Object)
