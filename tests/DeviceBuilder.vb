@@ -43,7 +43,7 @@ Public Module DeviceBuilder
         Dim tracks As New List(Of TestTrack)
         For i As Integer = 0 To 11
             Dim row As String() = rows(Math.Min(i, 5))
-            Dim track As New TestTrack With {.Id = 100 + i, .Name = row(0), .Artist = row(1), .Album = row(2), .Genre = row(3), .Kind = row(4), .Millis = CInt(row(5)), .TrackNumber = CInt(row(6)), .PlayCount = i, .Stars = If(i = 0, 80, 0), .Bytes = 2000 + 100 * i}
+            Dim track As New TestTrack With {.Id = 100 + i, .Name = row(0), .Artist = row(1), .Album = row(2), .Genre = row(3), .Kind = row(4), .Millis = CInt(row(5)), .TrackNumber = CInt(row(6)), .PlayCount = i, .Stars = If(i = 0, 80, 0), .Bytes = 300000 + 10000 * i}
             If i > 5 Then
                 track.Name = "Song " & i
                 track.Artist = "Filler"

@@ -22,7 +22,7 @@ End Class
 ''' DLG_TransferStatus...) belong to the thread that uses them. A modal dialog that opens meanwhile,
 ''' on any thread, is noted in DialogsShown and answered with Cancel, or with DialogAnswers' entry.
 ''' </summary>
-Public Module UI
+Friend Module UI
     Private host As Form
     Private ReadOnly answered As New List(Of Form)
     Public ReadOnly DialogsShown As New List(Of String)
@@ -33,7 +33,7 @@ Public Module UI
             Dim ready As New ManualResetEvent(False)
             Dim uiThread As New Thread(Sub()
                                            host = New Form()
-                                           host.CreateControl()
+                                           Dim handle As IntPtr = host.Handle
                                            Dim answerer As New Windows.Forms.Timer()
                                            answerer.Interval = 100
                                            AddHandler answerer.Tick, AddressOf answerDialogs
@@ -89,7 +89,7 @@ End Module
 ''' <summary>
 ''' The program as its start makes it, with the stand-ins pointed at this test run's folders.
 ''' </summary>
-Public Module TestProgram
+Friend Module TestProgram
     Public ReadOnly Folder As String = Path.Combine(Path.GetTempPath(), "PodToPC.Tests." & Process.GetCurrentProcess().Id)
     Public ReadOnly LibraryXML As String = Path.Combine(Folder, "iTunes", "iTunes Music Library.xml")
     Public ReadOnly DeviceFolder As String = Path.Combine(Folder, "device")

@@ -1,0 +1,23 @@
+<Collection("1 Start")>
+Public Class StartTests
+
+    <Fact>
+    Public Sub Start_ShowsSummaryWithITunesReachedAndScanningUnderWay()
+        UI.Run(Sub()
+                   Settings.b_showQuickRefOnStart = True
+                   Dim form As PodRip = TestProgram.MainForm()
+                   Assert.NotNull(GlobalVars.iTApp)
+                   Assert.True(File.Exists(TestProgram.LibraryXML))
+                   Assert.Equal(TestProgram.LibraryXML, Settings.iTunesMusicLibraryXMLpath)
+                   ' The music folder came out of the library XML that the iTunes stand-in wrote.
+                   Assert.EndsWith("iTunes Music\", GlobalVars.localMusicDir)
+                   Assert.Equal(GlobalVars.localMusicDir, Settings.destinationSavePath)
+                   Assert.True(Directory.Exists(GlobalVars.appDirectory))
+                   Assert.True(form.Timer1.Enabled)
+                   Assert.Same(form.tab_Summary, form.TabControl1.SelectedTab)
+                   Assert.Equal("Initalizing iTunes Interface...", PodToPC.My.MyProject.Forms.SplashScreen1.splashText)
+                   Assert.NotNull(UI.OpenForm("QuickReference"))
+               End Sub)
+    End Sub
+
+End Class
