@@ -129,3 +129,23 @@ Friend Module TestProgram
         UI.WaitFor(Function() Not GlobalVars.iPodisLoaded)
     End Sub
 End Module
+
+''' <summary>
+''' An iPhone with older firmware and the twelve mixed tracks, plugged in for a test class.
+''' </summary>
+Public Class ConnectedIPhone
+    Implements IDisposable
+
+    Public ReadOnly Tracks As List(Of TestTrack) = DeviceBuilder.MixedTracks()
+
+    Public Sub New()
+        UI.Run(Sub()
+                   TestProgram.MainForm()
+                   TestProgram.ConnectDevice(Sub(folder) DeviceBuilder.WriteIPhone(folder, Tracks, False))
+               End Sub)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        UI.Run(AddressOf TestProgram.DisconnectDevice)
+    End Sub
+End Class
