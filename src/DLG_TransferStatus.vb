@@ -10,7 +10,10 @@ Public Class DLG_TransferStatus
     ''' </summary>
     Public Shared trnasferIsCancelled As Boolean = False
 
-    Private Sub DLG_TransferStatus_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    ''' <summary>
+    ''' A cancel belongs to one transfer: device copies made later (connect, preview) read the flag too.
+    ''' </summary>
+    Private Sub DLG_TransferStatus_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load, Me.FormClosed
         trnasferIsCancelled = False
     End Sub
 

@@ -174,6 +174,7 @@ Public Class iTunesXMLreader
                     ItunesTrackInfo.Add(getDictInfo(iTunesTrackDictReader))
                 End If
             Loop
+            iTunesTrackDictReader.Close()
 
 
             Dim podOnlyMusicCount As Integer = 0
@@ -286,6 +287,7 @@ Public Class iTunesXMLreader
                 Loop
             End If
         Loop
+        iTunesTrackDictReader.Close()
         ' With no playlists, the upper bound is -1, which gives an empty array.
         Dim itunesPlaylistArray(globalITunesPLaylists.Count - 1) As ITunesPlaylist
 

@@ -58,6 +58,8 @@ Friend Module UI
     End Sub
 
     Private Sub answerDialogs(ByVal sender As Object, ByVal e As EventArgs)
+        ' A dialog hidden again may be shown again (default instances are).
+        answered.RemoveAll(Function(f) Not f.Visible)
         For Each openForm As Form In Application.OpenForms.Cast(Of Form)().ToArray()
             If openForm.Modal AndAlso openForm.Visible AndAlso Not answered.Contains(openForm) Then
                 answered.Add(openForm)
