@@ -652,7 +652,7 @@ Partial Public Class PodRip
 
     Private Sub PodRip_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
         If My.Settings.b_showQuickRefOnStart Then
-            QuickReference.Show()
+            QuickReference.ShowDialog()
         End If
     End Sub
 

@@ -5,7 +5,9 @@ Public Class StartTests
     Public Sub Start_ShowsSummaryWithITunesReachedAndScanningUnderWay()
         UI.Run(Sub()
                    Settings.b_showQuickRefOnStart = True
+                   UI.DialogsShown.Clear()
                    Dim form As PodRip = TestProgram.MainForm()
+                   UI.WaitFor(Function() UI.DialogsShown.Contains("QuickReference"))
                    Assert.NotNull(GlobalVars.iTApp)
                    Assert.True(File.Exists(TestProgram.LibraryXML))
                    Assert.Equal(TestProgram.LibraryXML, Settings.iTunesMusicLibraryXMLpath)
@@ -16,7 +18,6 @@ Public Class StartTests
                    Assert.True(form.Timer1.Enabled)
                    Assert.Same(form.tab_Summary, form.TabControl1.SelectedTab)
                    Assert.Equal("Initalizing iTunes Interface...", PodToPC.My.MyProject.Forms.SplashScreen1.splashText)
-                   Assert.NotNull(UI.OpenForm("QuickReference"))
                End Sub)
     End Sub
 

@@ -20,13 +20,14 @@ End Class
 ''' <summary>
 ''' Runs test code on one UI thread, as the program runs: VB's default form instances (PodRip,
 ''' DLG_TransferStatus...) belong to the thread that uses them. A modal dialog that opens meanwhile,
-''' on any thread, is noted in DialogsShown and answered with Cancel, or with DialogAnswers' entry.
+''' on any thread, is noted in DialogsShown and closed with Cancel, or handed to its entry in
+''' DialogActions, which answers it as a user would.
 ''' </summary>
 Friend Module UI
     Private host As Form
     Private ReadOnly answered As New List(Of Form)
     Public ReadOnly DialogsShown As New List(Of String)
-    Public ReadOnly DialogAnswers As New Dictionary(Of String, DialogResult)
+    Public ReadOnly DialogActions As New Dictionary(Of String, Action(Of Form))
 
     Public Sub Run(ByVal action As Action)
         If host Is Nothing Then
@@ -64,9 +65,13 @@ Friend Module UI
             If openForm.Modal AndAlso openForm.Visible AndAlso Not answered.Contains(openForm) Then
                 answered.Add(openForm)
                 DialogsShown.Add(openForm.Name)
-                Dim answer As DialogResult = DialogResult.Cancel
-                If DialogAnswers.ContainsKey(openForm.Name) Then answer = DialogAnswers(openForm.Name)
-                openForm.BeginInvoke(New MethodInvoker(Sub() openForm.DialogResult = answer))
+                Dim dialog As Form = openForm
+                If DialogActions.ContainsKey(dialog.Name) Then
+                    Dim action As Action(Of Form) = DialogActions(dialog.Name)
+                    dialog.BeginInvoke(New MethodInvoker(Sub() action(dialog)))
+                Else
+                    dialog.BeginInvoke(New MethodInvoker(Sub() dialog.DialogResult = DialogResult.Cancel))
+                End If
             End If
         Next
     End Sub
