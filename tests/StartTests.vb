@@ -21,4 +21,25 @@ Public Class StartTests
                End Sub)
     End Sub
 
+    <Fact>
+    Public Sub ITunesThatCannotBeCreated_IsTriedAgainFromTheLaunchFailureDialog()
+        UI.Run(Sub()
+                   Dim reached As iTunesLib.iTunesApp = GlobalVars.iTApp
+                   GlobalVars.iTApp = Nothing
+                   ' A folder where the library file belongs: the iTunes stand-in cannot start.
+                   Directory.CreateDirectory(TestProgram.Folder)
+                   Environment.SetEnvironmentVariable("ITUNES_LIBRARY_XML", TestProgram.Folder)
+                   UI.DialogActions("DLG_iTunesLaunchFailure") = Sub(dialog)
+                                                                     Environment.SetEnvironmentVariable("ITUNES_LIBRARY_XML", TestProgram.LibraryXML)
+                                                                     CType(dialog, DLG_iTunesLaunchFailure).btn_TryAgain.PerformClick()
+                                                                 End Sub
+                   UI.DialogsShown.Clear()
+                   GlobalVars.initiateGlobalVars()
+                   UI.DialogActions.Remove("DLG_iTunesLaunchFailure")
+                   Assert.Equal({"DLG_iTunesLaunchFailure"}, UI.DialogsShown)
+                   Assert.NotNull(GlobalVars.iTApp)
+                   Assert.NotSame(reached, GlobalVars.iTApp)
+               End Sub)
+    End Sub
+
 End Class
