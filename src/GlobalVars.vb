@@ -47,11 +47,12 @@ Public Class GlobalVars
             My.Settings.destinationSavePath = myXMLReader.setLocalMusicDir
         End If
         If My.Settings.checkItunesForExistingTracks Then
-            ' If reading playlists fails, the error is swallowed and globalITunesPlaylists keeps
+            ' If reading playlists fails, the error is logged and globalITunesPlaylists keeps
             ' its previous value, which may be Nothing.
             Try
                 GlobalVars.globalITunesPlaylists = myXMLReader.getITunesPlaylists()
             Catch ex As Exception
+                EventLogger.WriteEvent("!!iTunes playlists not read!! " & ex.ToString)
 
             End Try
         End If
@@ -120,8 +121,8 @@ Public Class iTunesXMLreader
         ' A 100-character line gives 42 characters.
         Dim newpathWET As String = lineStatus.Substring(49, lineStatus.Length - 58)
 
-        ' UrlDecode also turns "+" into a space.
-        GlobalVars.localMusicDir = HttpUtility.UrlDecode(newpathWET).Replace("/", "\")
+        ' Only %XX escapes are decoded, so a "+" in a folder name stays a "+".
+        GlobalVars.localMusicDir = Uri.UnescapeDataString(newpathWET).Replace("/", "\")
         PodRip.FolderBrowserDialog1.SelectedPath = GlobalVars.localMusicDir
         Return GlobalVars.localMusicDir
 
@@ -148,7 +149,7 @@ Public Class iTunesXMLreader
             If currentLine.StartsWith(vbTab & vbTab & vbTab & "<key>Location</key>") Then 'Is "\t\t\t<key>Location</key><string>"
                 ' Drops 47 leading characters, which is 17 more than the 30-character tag prefix,
                 ' and the 9 trailing ones of "</string>".
-                thisDictInfo.PClocation = HttpUtility.UrlDecode(currentLine.Substring(47, currentLine.Length - 9 - 47))
+                thisDictInfo.PClocation = Uri.UnescapeDataString(currentLine.Substring(47, currentLine.Length - 9 - 47))
             End If
         Loop
         Return thisDictInfo
@@ -156,7 +157,7 @@ Public Class iTunesXMLreader
     End Function
 
     Public Sub setTracksExistLocally()
-        ' Any failure is swallowed: tracks already marked stay marked and the labels keep their
+        ' Any failure is logged: tracks already marked stay marked and the labels keep their
         ' previous text.
         Try
 
@@ -243,6 +244,7 @@ Public Class iTunesXMLreader
 
 
         Catch ex As Exception
+            EventLogger.WriteEvent("!!iTunes track matching failed!! " & ex.ToString)
         End Try
     End Sub
 
@@ -272,8 +274,8 @@ Public Class iTunesXMLreader
                     If currentLine_trimmed = vbTab & vbTab & vbTab & "<key>Master</key><true/>" Then
                         globalITunesPLaylists(globalITunesPLaylists.Count - 1).isMaster = True
                     End If
-                    If currentLine_trimmed = vbTab & vbTab & vbTab & "<key>Playlist Persistent ID</key>" Then
-                        globalITunesPLaylists(globalITunesPLaylists.Count - 1).PersisentID = currentLine_trimmed.Substring(43, currentLine_trimmed.Length - 9 - 43)
+                    If currentLine_trimmed.StartsWith(vbTab & vbTab & vbTab & "<key>Playlist Persistent ID</key>") Then
+                        globalITunesPLaylists(globalITunesPLaylists.Count - 1).PersisentID = currentLine_trimmed.Substring(44, currentLine_trimmed.Length - 9 - 44)
                     End If
 
                     ' The 33 leading characters are five tabs plus the tags, and the 10 trailing

@@ -256,7 +256,7 @@ Public Class ShowPlaylists
             tempTrackIDref = ipod1.trackIDref
             tempLib = ipod1.musicLib
             ' Playlist 0 becomes the root node, and every other playlist becomes a child of it.
-            ' Any exception is swallowed. If it happens before the Clear below, the old tree
+            ' Any exception is logged. If it happens before the Clear below, the old tree
             ' stays.
             Dim tempNodeArrray(ipod1.playlists.Length - 2) As TreeNode
             Dim counter As Integer
@@ -271,6 +271,7 @@ Public Class ShowPlaylists
             masterPlaylistNode.Tag = ipod1.playlists(0)
             PodRip.TreeView1.Nodes.Add(masterPlaylistNode)
         Catch resultex As Exception
+            EventLogger.WriteEvent("Playlist tree Error! " & resultex.ToString)
         End Try
     End Sub
 End Class

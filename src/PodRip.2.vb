@@ -202,10 +202,11 @@ Partial Public Class PodRip
                 tempCount = 0
                 tempPath = appDirectory + "tempTrk" + extension
                 ' Picks the first temp name not already on disk, trying tempTrk.ext, then
-                ' tempTrk1.ext, tempTrk2.ext and so on. The copy below always targets a path that
+                ' tempTrk1.ext, tempTrk2.ext and so on. An earlier copy that the player is not
+                ' holding is deleted and its name reused. The copy below always targets a path that
                 ' did not exist when it was checked.
                 While System.IO.File.Exists(tempPath)
-                    If (qtPlugin.URL <> qtPlugin.URL) Then
+                    If (qtPlugin.URL <> tempPath) Then
                         Try
                             System.IO.File.Delete(tempPath)
                         Catch ex As Exception

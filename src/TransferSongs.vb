@@ -178,7 +178,7 @@ Public Class TransferSongs
                         End While
                         ' Once useiPodRoot is set, later missing files in this run fail without
                         ' asking. Only Transfer_Checked_Songs resets it.
-                        If DLG_iPodSourceLost.DialogResult = Windows.Forms.DialogResult.None Then
+                        If DLG_iPodSourceLost.DialogResult <> Windows.Forms.DialogResult.Retry Then
                             useiPodRoot = True
                         End If
                     End If
@@ -326,6 +326,7 @@ Public Class TransferSongs
 
                     RaiseEvent CurrentListIndexChanged()
 
+                    Dim wasAlreadyOnPC As Boolean = tempPodTrack.isAlreadyOnPC
                     If Not tempPodTrack.isAlreadyOnPC Then 'if its not on the pc, import the track from ipod; else just use location from ipod bc its already on pc
 
                         EventLogger.WriteEvent("Copying... " & tempPodTrack.Name)
@@ -339,9 +340,9 @@ Public Class TransferSongs
 
                     End If
                     If My.Settings.shouldAddTracksToPlaylistsInItunes = True Then
-                        ' Playlist adds also run for tracks copied in this run, and every
-                        ' successful add counts here.
-                        If addTrackIntoITunesListviews(tempPodTrack) Then alreadyinPC += 1
+                        ' Playlist adds also run for tracks copied in this run, but only tracks
+                        ' that were already on the PC count here.
+                        If addTrackIntoITunesListviews(tempPodTrack) AndAlso wasAlreadyOnPC Then alreadyinPC += 1
                     End If
                 Catch ex As Exception
                     EventLogger.WriteEvent("!!Error Transferring a Track -  " & ex.ToString)

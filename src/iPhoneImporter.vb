@@ -65,6 +65,8 @@ Public Class iPhoneImporter
         If File.Exists(GlobalVars.appDirectory & "iTunesDB") Then
             File.Delete(GlobalVars.appDirectory & "iTunesDB")
         End If
+        ' The paths below are whole device paths, so the flag from an earlier phone must not apply.
+        isJailbroken = False
         If GlobalVars.thisiPhone.Exists("/iTunes_Control/iTunes/iTunesDB") Then
             System.IO.Directory.CreateDirectory(GlobalVars.appDirectory)
             ' CreateDirectory does nothing when the folder already exists.
@@ -92,6 +94,8 @@ Public Class iPhoneImporter
         If File.Exists(GlobalVars.appDirectory & "Dynamic.itdb") Then
             File.Delete(GlobalVars.appDirectory & "\Dynamic.itdb")
         End If
+        ' The paths below are whole device paths, so the flag from an earlier phone must not apply.
+        isJailbroken = False
         If GlobalVars.thisiPhone.Exists(filePath_) Then
             System.IO.Directory.CreateDirectory(GlobalVars.appDirectory)
             copyFromPhone(filePath_, GlobalVars.appDirectory & "\Library.itdb")

@@ -191,7 +191,7 @@ Namespace iTunesLib
             End Using
             Dim library As Dictionary(Of String, XmlNode) = readDict(document.SelectSingleNode("/plist/dict"))
             Dim byID As New Dictionary(Of Integer, IITTrack)
-            If library.ContainsKey("Music Folder") Then musicFolder = HttpUtility.UrlDecode(library("Music Folder").InnerText.Replace("file://localhost/", ""))
+            If library.ContainsKey("Music Folder") Then musicFolder = Uri.UnescapeDataString(library("Music Folder").InnerText.Replace("file://localhost/", ""))
             If library.ContainsKey("Tracks") Then
                 For Each trackDict As XmlNode In library("Tracks").SelectNodes("dict")
                     Dim values As Dictionary(Of String, XmlNode) = readDict(trackDict)
@@ -201,7 +201,7 @@ Namespace iTunesLib
                     track.Artist = textOf(values, "Artist")
                     track.Album = textOf(values, "Album")
                     track.Genre = textOf(values, "Genre")
-                    track.Location = HttpUtility.UrlDecode(textOf(values, "Location").Replace("file://localhost/", ""))
+                    track.Location = Uri.UnescapeDataString(textOf(values, "Location").Replace("file://localhost/", ""))
                     If textOf(values, "Play Count") <> "" Then track.PlayedCount = CInt(textOf(values, "Play Count"))
                     If textOf(values, "Rating") <> "" Then track.Rating = CInt(textOf(values, "Rating"))
                     byID(track.TrackID) = track

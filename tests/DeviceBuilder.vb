@@ -212,6 +212,7 @@ Public Module DeviceBuilder
         Next
         xml.AppendLine(t & "</dict>").AppendLine(t & "<key>Playlists</key>").AppendLine(t & "<array>")
         xml.AppendLine(t & t & "<dict>").AppendLine(t & t & t & "<key>Name</key><string>Library</string>").AppendLine(t & t & t & "<key>Master</key><true/>")
+        xml.AppendLine(t & t & t & "<key>Playlist Persistent ID</key><string>1A2B3C4D5E6F7081</string>")
         xml.AppendLine(t & t & t & "<key>Playlist Items</key>").AppendLine(t & t & t & "<array>")
         For Each track As TestTrack In tracks
             xml.AppendLine(t & t & t & t & "<dict>").AppendLine(t & t & t & t & t & "<key>Track ID</key><integer>" & track.Id & "</integer>").AppendLine(t & t & t & t & "</dict>")

@@ -114,6 +114,7 @@ Public Class DeviceTests
                    Assert.Equal("       9 (3.1 MB)", form.lbl_podOnlyMusic.Text)
                    Assert.Single(playlists)
                    Assert.True(playlists(0).isMaster)
+                   Assert.Equal("1A2B3C4D5E6F7081", playlists(0).PersisentID)
                    Assert.Equal(New ArrayList From {100, 103}, playlists(0).ITunesTrackIDs)
                    GlobalVars.iPodisLoaded = False
                End Sub)
@@ -138,6 +139,12 @@ Public Class DeviceTests
                    Assert.Equal({"?", "?"}, {form.lbl_iPodName.Text, form.lbl_totalTrackCount.Text})
                    Assert.Empty(form.TreeView1.Nodes)
                    Assert.True(form.Timer1.Enabled)
+
+                   ' A jailbroken phone keeps its tree under /var/mobile/Media; the phone after it
+                   ' is read from the usual root.
+                   TestProgram.ConnectDevice(Sub(folder) DeviceBuilder.WriteIPhone(Path.Combine(folder, "var", "mobile", "Media"), tracks, False))
+                   Assert.Equal({"Test iPhone", "12"}, {form.lbl_iPodName.Text, form.lbl_totalTrackCount.Text})
+                   TestProgram.DisconnectDevice()
 
                    Dim xml As String = Path.Combine(Scratch, "library" & Now.Ticks & ".xml")
                    DeviceBuilder.WriteLibraryXML(xml, "/music/", {tracks(1), tracks(5)})

@@ -48,6 +48,8 @@ Public Class PreviewTests
                    Assert.Equal("Filler - Song 10", nowPlaying(form))
                    form.qtPlugin.EndMovie()
                    Assert.Equal("Filler - Song 11", nowPlaying(form))
+                   ' Earlier temp copies that the player no longer holds are reused, not piled up.
+                   Assert.Contains(Path.GetFileName(form.qtPlugin.URL), {"tempTrk.mp3", "tempTrk1.mp3"})
                End Sub)
     End Sub
 

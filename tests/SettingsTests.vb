@@ -38,7 +38,7 @@ Public Class SettingsTests
     End Sub
 
     <Fact>
-    Public Sub Language_SpanishRelabelsTheFormsAndIsRemembered()
+    Public Sub Language_SpanishAndGermanRelabelTheFormsAndAreRemembered()
         UI.Run(Sub()
                    Dim form As PodRip = TestProgram.MainForm()
                    form.TranslateToolStripMenuItem.PerformClick()
@@ -48,6 +48,11 @@ Public Class SettingsTests
                    Assert.NotEqual("Preferences - Pod to PC", PodToPC.My.MyProject.Forms.DLG_Prefs.Text)
                    Assert.Equal("es", File.ReadAllText(GlobalVars.appDirectory & "language.txt").Trim())
                    Assert.Null(UI.OpenForm("Translate"))
+
+                   form.TranslateToolStripMenuItem.PerformClick()
+                   CType(UI.OpenForm("Translate"), Translate).btn_German.PerformClick()
+                   Assert.Equal({"Datei", "Übersicht", "Bearbeiten"}, {form.FileToolStripMenuItem1.Text, form.tab_Summary.Text, form.EditToolStripMenuItem.Text})
+                   Assert.Equal("de", File.ReadAllText(GlobalVars.appDirectory & "language.txt").Trim())
 
                    form.TranslateToolStripMenuItem.PerformClick()
                    CType(UI.OpenForm("Translate"), Translate).btn_English.PerformClick()
