@@ -45,7 +45,10 @@ Friend Module UI
             uiThread.IsBackground = True
             uiThread.SetApartmentState(ApartmentState.STA)
             uiThread.Start()
-            ready.WaitOne()
+            ' A thread that dies before it is ready (no X display) fails the test instead of hanging it.
+            Do Until ready.WaitOne(100)
+                If Not uiThread.IsAlive Then Throw New InvalidOperationException("the UI thread could not start; see README on -noreset")
+            Loop
         End If
         Dim failure As Exception = Nothing
         host.Invoke(New MethodInvoker(Sub()
