@@ -122,27 +122,27 @@ Public Class DBScanner
     Public Shared Function getTime(ByVal millis As Long) As String
         Dim minutes As String = ""
         Dim hours As Integer = 0
-        Dim ok As Integer = millis \ 60000
-        If ok > 59 Then
-            hours = ok \ 60
+        Dim wholeMinutes As Integer = millis \ 60000
+        If wholeMinutes > 59 Then
+            hours = wholeMinutes \ 60
             minutes = CStr(hours) & ":"
-            ok = ok Mod 60
-            If ok < 10 Then
-                minutes = minutes & "0" & ok.ToString & ":"
+            wholeMinutes = wholeMinutes Mod 60
+            If wholeMinutes < 10 Then
+                minutes = minutes & "0" & wholeMinutes.ToString & ":"
             Else
-                minutes = minutes & ok.ToString & ":"
+                minutes = minutes & wholeMinutes.ToString & ":"
             End If
         End If
 
-        Dim nextParts As Double = (millis Mod 60000) \ 1000
+        Dim secondsPart As Double = (millis Mod 60000) \ 1000
         Dim seconds As String
-        If nextParts < 10 Then
-            seconds = "0" & CStr(nextParts)
+        If secondsPart < 10 Then
+            seconds = "0" & CStr(secondsPart)
         Else
-            seconds = CStr(nextParts)
+            seconds = CStr(secondsPart)
         End If
         If hours = 0 Then
-            minutes = minutes & CStr(ok) & ":" & seconds
+            minutes = minutes & CStr(wholeMinutes) & ":" & seconds
         Else
             minutes = minutes & seconds
         End If
@@ -317,8 +317,8 @@ Public Class DBScanner
             playLists(j).NumberOfTracks = numDataRecs2
             ' The array has numDataRecs2 + 1 slots and the last one stays 0, so use NumberOfTracks
             ' as the count.
-            Dim daTracks(numDataRecs2) As Integer
-            playLists(j).trackIDs = daTracks
+            Dim playlistTrackIDs(numDataRecs2) As Integer
+            playLists(j).trackIDs = playlistTrackIDs
             For k As Integer = 0 To numPlaylistItems - 1
                 Dim thisChunk2 As String = New String(pod.ReadChars(4))
                 Dim chunkLen2 As Integer = pod.ReadUInt32
@@ -450,7 +450,7 @@ Public Class PodMusicTrack
     Public MasterListIDNum As String
     Public Name As String = ""
     Public Artist As String = ""
-    Public Composor As String = ""
+    Public Composer As String = ""
     Public Album As String = ""
     Public Genre As String = ""
     Public Time As String = ""

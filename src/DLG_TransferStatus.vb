@@ -8,18 +8,18 @@ Public Class DLG_TransferStatus
     ''' Shared because the copy runs on a worker thread, and a default instance used from that
     ''' thread is a different form from the one shown here.
     ''' </summary>
-    Public Shared trnasferIsCancelled As Boolean = False
+    Public Shared transferIsCancelled As Boolean = False
 
     ''' <summary>
     ''' A cancel belongs to one transfer: device copies made later (connect, preview) read the flag too.
     ''' </summary>
     Private Sub DLG_TransferStatus_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load, Me.FormClosed
-        trnasferIsCancelled = False
+        transferIsCancelled = False
     End Sub
 
     Private Sub btn_Cancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Cancel.Click
         ' The copy loop reads the flag between tracks, so the track in progress still finishes.
-        trnasferIsCancelled = True
+        transferIsCancelled = True
         Me.lbl_nowTransferring.Text = "Cancelling..."
     End Sub
 

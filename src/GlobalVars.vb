@@ -119,10 +119,10 @@ Public Class iTunesXMLreader
 
         ' Keeps the text from index 49 up to 9 characters before the end, which drops "</string>".
         ' A 100-character line gives 42 characters.
-        Dim newpathWET As String = lineStatus.Substring(49, lineStatus.Length - 58)
+        Dim encodedPath As String = lineStatus.Substring(49, lineStatus.Length - 58)
 
         ' Only %XX escapes are decoded, so a "+" in a folder name stays a "+".
-        GlobalVars.localMusicDir = Uri.UnescapeDataString(newpathWET).Replace("/", "\")
+        GlobalVars.localMusicDir = Uri.UnescapeDataString(encodedPath).Replace("/", "\")
         PodRip.FolderBrowserDialog1.SelectedPath = GlobalVars.localMusicDir
         Return GlobalVars.localMusicDir
 
@@ -255,34 +255,34 @@ Public Class iTunesXMLreader
 
         Do Until iTunesTrackDictReader.ReadLine = vbTab & "<key>Playlists</key>"
         Loop
-        Dim currentLine_trimmed As String = ""
+        Dim currentLine As String = ""
 
         Do While (iTunesTrackDictReader.Peek() <> -1)
-            currentLine_trimmed = iTunesTrackDictReader.ReadLine
+            currentLine = iTunesTrackDictReader.ReadLine
             ' Only lines that are exactly two tabs plus "<dict>" start a playlist. The exact match
             ' at "\t\t</dict>" means deeper nested dicts do not end it.
-            If currentLine_trimmed = vbTab & vbTab & "<dict>" Then
+            If currentLine = vbTab & vbTab & "<dict>" Then
                 globalITunesPLaylists.Add(New ITunesPlaylist())
-                Do Until currentLine_trimmed = vbTab & vbTab & "</dict>"
-                    currentLine_trimmed = iTunesTrackDictReader.ReadLine
+                Do Until currentLine = vbTab & vbTab & "</dict>"
+                    currentLine = iTunesTrackDictReader.ReadLine
                     ' The 26 leading characters are the prefix and the 9 trailing ones are
                     ' "</string>".
-                    If currentLine_trimmed.StartsWith(vbTab & vbTab & vbTab & "<key>Name</key>") Then globalITunesPLaylists(globalITunesPLaylists.Count - 1).Name = currentLine_trimmed.Substring(26, currentLine_trimmed.Length - 9 - 26)
-                    If currentLine_trimmed = vbTab & vbTab & vbTab & "<key>Smart Info</key>" Then
+                    If currentLine.StartsWith(vbTab & vbTab & vbTab & "<key>Name</key>") Then globalITunesPLaylists(globalITunesPLaylists.Count - 1).Name = currentLine.Substring(26, currentLine.Length - 9 - 26)
+                    If currentLine = vbTab & vbTab & vbTab & "<key>Smart Info</key>" Then
                         globalITunesPLaylists(globalITunesPLaylists.Count - 1).isSmartPlaylist = True
                     End If
-                    If currentLine_trimmed = vbTab & vbTab & vbTab & "<key>Master</key><true/>" Then
+                    If currentLine = vbTab & vbTab & vbTab & "<key>Master</key><true/>" Then
                         globalITunesPLaylists(globalITunesPLaylists.Count - 1).isMaster = True
                     End If
-                    If currentLine_trimmed.StartsWith(vbTab & vbTab & vbTab & "<key>Playlist Persistent ID</key>") Then
-                        globalITunesPLaylists(globalITunesPLaylists.Count - 1).PersisentID = currentLine_trimmed.Substring(44, currentLine_trimmed.Length - 9 - 44)
+                    If currentLine.StartsWith(vbTab & vbTab & vbTab & "<key>Playlist Persistent ID</key>") Then
+                        globalITunesPLaylists(globalITunesPLaylists.Count - 1).PersistentID = currentLine.Substring(44, currentLine.Length - 9 - 44)
                     End If
 
                     ' The 33 leading characters are five tabs plus the tags, and the 10 trailing
                     ' ones are "</integer>".
-                    If currentLine_trimmed.StartsWith(vbTab & vbTab & vbTab & vbTab & vbTab & "<key>Track ID</key>") Then
+                    If currentLine.StartsWith(vbTab & vbTab & vbTab & vbTab & vbTab & "<key>Track ID</key>") Then
                         'Is "\t\t\t\t\t<key>Track ID</key><integer>"
-                        Dim thisSongInt As Integer = Integer.Parse(currentLine_trimmed.Substring(33, currentLine_trimmed.Length - 10 - 33))
+                        Dim thisSongInt As Integer = Integer.Parse(currentLine.Substring(33, currentLine.Length - 10 - 33))
                         globalITunesPLaylists(globalITunesPLaylists.Count - 1).ITunesTrackIDs.add(thisSongInt)
                     End If
 
@@ -309,7 +309,7 @@ Public Class ITunesPlaylist
     Public ITunesTrackIDs As New ArrayList
     Public Name As String
     Public isSmartPlaylist As Boolean = False
-    Public PersisentID As String = ""
+    Public PersistentID As String = ""
     Public isMaster As Boolean = False
     Public isNewPlaylist As Boolean
 End Class

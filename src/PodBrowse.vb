@@ -258,16 +258,16 @@ Public Class ShowPlaylists
             ' Playlist 0 becomes the root node, and every other playlist becomes a child of it.
             ' Any exception is logged. If it happens before the Clear below, the old tree
             ' stays.
-            Dim tempNodeArrray(ipod1.playlists.Length - 2) As TreeNode
+            Dim tempNodeArray(ipod1.playlists.Length - 2) As TreeNode
             Dim counter As Integer
             For counter = 1 To ipod1.playlists.Length - 1
                 Dim thisNode As New TreeNode(ipod1.playlists(counter).Name, 1, 1)
                 thisNode.Tag = ipod1.playlists(counter)
-                tempNodeArrray(counter - 1) = thisNode
+                tempNodeArray(counter - 1) = thisNode
             Next
-            Dim thisNodeArrray As TreeNode() = tempNodeArrray
+            Dim thisNodeArray As TreeNode() = tempNodeArray
             PodRip.TreeView1.Nodes.Clear()
-            Dim masterPlaylistNode As New TreeNode(ipod1.ipodName, 0, 0, tempNodeArrray)
+            Dim masterPlaylistNode As New TreeNode(ipod1.ipodName, 0, 0, tempNodeArray)
             masterPlaylistNode.Tag = ipod1.playlists(0)
             PodRip.TreeView1.Nodes.Add(masterPlaylistNode)
         Catch resultex As Exception

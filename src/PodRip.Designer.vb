@@ -176,7 +176,7 @@ Partial Class PodRip
         Me.timer_iPodConnectCheck = New System.Windows.Forms.Timer(Me.components)
         Me.FolderBrowserDialog1 = New System.Windows.Forms.FolderBrowserDialog
         Me.ofd_FindiTunesLibXML = New System.Windows.Forms.OpenFileDialog
-        Me.fbd_selectMyMuiscFolder = New System.Windows.Forms.FolderBrowserDialog
+        Me.fbd_selectMyMusicFolder = New System.Windows.Forms.FolderBrowserDialog
         Me.SplitContainer1.Panel1.SuspendLayout()
         Me.SplitContainer1.Panel2.SuspendLayout()
         Me.SplitContainer1.SuspendLayout()

@@ -30,7 +30,7 @@ Partial Public Class PodRip
     Friend WithEvents WelcomeScreenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents GetRegistrationCodeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents EnterRegistrationCodeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents fbd_selectMyMuiscFolder As System.Windows.Forms.FolderBrowserDialog
+    Friend WithEvents fbd_selectMyMusicFolder As System.Windows.Forms.FolderBrowserDialog
     Friend WithEvents ShowEventLoggerToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents dbScan As DBScanner
     Friend WithEvents songtransfer As TransferSongs
@@ -78,22 +78,22 @@ Partial Public Class PodRip
     ''' </summary>
     Private Function ConvertCapacityToText(ByVal num As Long)
 
-        Dim ConvertToUnsigned As ULong = num
-        If ConvertToUnsigned > 1024 Then
-            ConvertToUnsigned = ConvertToUnsigned / 1024
+        Dim capacity As ULong = num
+        If capacity > 1024 Then
+            capacity = capacity / 1024
         Else
-            Return ConvertToUnsigned.ToString + " B"
+            Return capacity.ToString + " B"
         End If
-        If ConvertToUnsigned > 1024 Then
-            ConvertToUnsigned = ConvertToUnsigned / 1024
+        If capacity > 1024 Then
+            capacity = capacity / 1024
         Else
-            Return ConvertToUnsigned.ToString + " KB"
+            Return capacity.ToString + " KB"
         End If
-        If ConvertToUnsigned > 1024 Then
-            ConvertToUnsigned = ConvertToUnsigned / 1024
-            Return ConvertToUnsigned.ToString + " GB"
+        If capacity > 1024 Then
+            capacity = capacity / 1024
+            Return capacity.ToString + " GB"
         Else
-            Return ConvertToUnsigned.ToString + " MB"
+            Return capacity.ToString + " MB"
         End If
     End Function
     Private Sub iPhoneConnected() Handles findiPhone.iPhoneIsNowConnected
@@ -622,9 +622,9 @@ Partial Public Class PodRip
 
         Catch ex As Exception
 
-            fbd_selectMyMuiscFolder.Description = "Pod to PC could not locate your 'My Music' folder.  Please manually select it to continue."
-            If fbd_selectMyMuiscFolder.ShowDialog = Windows.Forms.DialogResult.OK Then
-                appDir = fbd_selectMyMuiscFolder.SelectedPath + "\Pod to PC\"
+            fbd_selectMyMusicFolder.Description = "Pod to PC could not locate your 'My Music' folder.  Please manually select it to continue."
+            If fbd_selectMyMusicFolder.ShowDialog = Windows.Forms.DialogResult.OK Then
+                appDir = fbd_selectMyMusicFolder.SelectedPath + "\Pod to PC\"
                 appDirectory = appDir
             Else
                 Me.Close()

@@ -69,28 +69,28 @@ Partial Public Class PodRip
                             Or track.Album.ToUpper.Contains(matchText) Or track.Genre.ToUpper.Contains(matchText)) Then
 
                 countItems = countItems + 1
-                Dim aListView As ListViewItem
-                aListView = copyOfRow(fullList.Items(i))
-                aListView.Text = countItems 'necessary because playlist number may not be sequential
+                Dim trackRow As ListViewItem
+                trackRow = copyOfRow(fullList.Items(i))
+                trackRow.Text = countItems 'necessary because playlist number may not be sequential
                 showTotalTimeInSeconds = showTotalTimeInSeconds + track.timeInSeconds
                 showTotalSize = showTotalSize + track.Size
                 ' The check state comes from the track's isChecked, so a checked track stays
                 ' checked after the list is filtered again.
-                If aListView.Tag.isChecked Then
-                    aListView.Checked = True
-                    totalCheckedPlayTime = totalCheckedPlayTime + aListView.Tag.timeInSeconds
-                    totalCheckedSize = totalCheckedSize + aListView.Tag.Size
+                If trackRow.Tag.isChecked Then
+                    trackRow.Checked = True
+                    totalCheckedPlayTime = totalCheckedPlayTime + trackRow.Tag.timeInSeconds
+                    totalCheckedSize = totalCheckedSize + trackRow.Tag.Size
                 Else
-                    aListView.Checked = False
+                    trackRow.Checked = False
                 End If
-                If aListView.Tag.isTransfered Then
-                    aListView.ImageIndex = 8
+                If trackRow.Tag.isTransfered Then
+                    trackRow.ImageIndex = 8
                 End If
                 ' Count is read before Add, so rows 1, 3, 5 (zero based) are striped.
                 If ListView2.Items.Count Mod 2 = 1 Then
-                    aListView.BackColor = Color.Lavender
+                    trackRow.BackColor = Color.Lavender
                 End If
-                ListView2.Items.Add(aListView)
+                ListView2.Items.Add(trackRow)
             End If
         Next
         Dim totaltimesearchpage, totaltimeinmilliseconds As Long
@@ -578,7 +578,7 @@ Partial Public Class PodRip
     Private Sub btn_Transfer_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn_Transfer.MouseLeave
         btn_Transfer.Image = My.Resources.Resources.initiate_transfer_btn2_A
     End Sub
-    Private Sub btn_Transfer_click(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btn_Transfer.MouseDown
+    Private Sub btn_Transfer_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btn_Transfer.MouseDown
         btn_Transfer.Image = My.Resources.Resources.initiate_transfer_btn2_C
     End Sub
 #End Region

@@ -86,7 +86,7 @@ Partial Public Class PodRip
     Private CheckBox2 As System.Windows.Forms.CheckBox
     Private CheckBox3 As System.Windows.Forms.CheckBox
     Private importSearchPlaytime As System.Windows.Forms.ColumnHeader
-    Private impertSearchSize As System.Windows.Forms.ColumnHeader
+    Private importSearchSize As System.Windows.Forms.ColumnHeader
     Private importSearchArtist As System.Windows.Forms.ColumnHeader
     Private importSearchAlbum As System.Windows.Forms.ColumnHeader
     Private importSearchImageList As System.Windows.Forms.ImageList

@@ -3,17 +3,17 @@ Public NotInheritable Class SplashScreen1
     Public splashText As String = ""
 
     Private Event splashTextUpdated()
-    Sub SplashScreenTextUpdate(ByVal thisSpalshText As String)
-        splashText = thisSpalshText
+    Sub SplashScreenTextUpdate(ByVal thisSplashText As String)
+        splashText = thisSplashText
         RaiseEvent splashTextUpdated()
 
     End Sub
 
-    Private Sub showNowTransferring() Handles Me.splashTextUpdated
+    Private Sub showSplashText() Handles Me.splashTextUpdated
         If lbl_SplashLoadingItem.InvokeRequired Then
 
             ' Re-runs itself on the form's thread so a loader thread can update the label.
-            Me.Invoke(New ChangeLoadingNowLabel(AddressOf showNowTransferring))
+            Me.Invoke(New ChangeLoadingNowLabel(AddressOf showSplashText))
 
         Else
             lbl_SplashLoadingItem.Text = splashText

@@ -304,7 +304,7 @@ Public Class TransferSongs
 
                     ' Cancel is checked only between tracks. A track already in progress finishes
                     ' first.
-                    If DLG_TransferStatus.trnasferIsCancelled = True Then
+                    If DLG_TransferStatus.transferIsCancelled = True Then
                         EventLogger.WriteEvent("Transferring cancelled")
                         Exit For
                     End If
@@ -437,7 +437,7 @@ Public Class TransferSongs
         Dim thisPodPlaylist As PodPlaylist
         For mainCounter As Integer = 0 To ipod1.playlists.Length - 1
             thisPodPlaylist = ipod1.playlists(mainCounter)
-            If DLG_TransferStatus.trnasferIsCancelled Then
+            If DLG_TransferStatus.transferIsCancelled Then
                 Exit For
             End If
 
@@ -453,7 +453,7 @@ Public Class TransferSongs
 
                     tempPodTrack = podTracks(secondaryCounter)
                     If tempPodTrack Is Nothing Then Continue For
-                    If DLG_TransferStatus.trnasferIsCancelled Then
+                    If DLG_TransferStatus.transferIsCancelled Then
                         Exit For
                     End If
 

@@ -92,13 +92,13 @@ Public Class Translate
         ' For example, "C:\Tools\" gives "C:\Tools\language.txt", while "C:\Tools" would give
         ' "C:\Toolslanguage.txt". False means overwrite rather than append, so the file holds only
         ' the latest choice.
-        Dim längvar As New System.IO.StreamWriter(GlobalVars.appDirectory + "language.txt", False)
+        Dim languageFile As New System.IO.StreamWriter(GlobalVars.appDirectory + "language.txt", False)
         ' WriteLine stores the code followed by CR LF, so "en" becomes four characters in a UTF-8
         ' file without a byte order mark. Whatever reads it has to allow for the line ending
         ' before comparing codes.
-        längvar.WriteLine("en")
+        languageFile.WriteLine("en")
         ' Close flushes the buffered text. Until then the code may not have reached the disk.
-        längvar.Close()
+        languageFile.Close()
 
         ' Relabelling runs only after the file is closed, so the saved choice and the shown labels
         ' agree once this handler returns.
@@ -183,9 +183,9 @@ Public Class Translate
     ''' Same save, relabel and close sequence as btn_English_Click, storing "es".
     ''' </summary>
     Private Sub btn_Spanish_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Spanish.Click
-        Dim längvar As New System.IO.StreamWriter(GlobalVars.appDirectory + "language.txt", False)
-        längvar.WriteLine("es")
-        längvar.Close()
+        Dim languageFile As New System.IO.StreamWriter(GlobalVars.appDirectory + "language.txt", False)
+        languageFile.WriteLine("es")
+        languageFile.Close()
 
         translate_to_Spanish()
 
@@ -266,9 +266,9 @@ Public Class Translate
     ''' Same save, relabel and close sequence as btn_English_Click, storing "fr".
     ''' </summary>
     Private Sub btn_French_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_French.Click
-        Dim längvar As New System.IO.StreamWriter(GlobalVars.appDirectory + "language.txt", False)
-        längvar.WriteLine("fr")
-        längvar.Close()
+        Dim languageFile As New System.IO.StreamWriter(GlobalVars.appDirectory + "language.txt", False)
+        languageFile.WriteLine("fr")
+        languageFile.Close()
 
         translate_to_French()
 
@@ -350,9 +350,9 @@ Public Class Translate
     ''' Same save, relabel and close sequence as btn_English_Click, storing "de".
     ''' </summary>
     Private Sub btn_German_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_German.Click
-        Dim längvar As New System.IO.StreamWriter(GlobalVars.appDirectory + "language.txt", False)
-        längvar.WriteLine("de")
-        längvar.Close()
+        Dim languageFile As New System.IO.StreamWriter(GlobalVars.appDirectory + "language.txt", False)
+        languageFile.WriteLine("de")
+        languageFile.Close()
 
         translate_to_German()
 
@@ -433,9 +433,9 @@ Public Class Translate
     ''' same save, relabel and close sequence as the other buttons, storing "it".
     ''' </summary>
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        Dim längvar As New System.IO.StreamWriter(GlobalVars.appDirectory + "language.txt", False)
-        längvar.WriteLine("it")
-        längvar.Close()
+        Dim languageFile As New System.IO.StreamWriter(GlobalVars.appDirectory + "language.txt", False)
+        languageFile.WriteLine("it")
+        languageFile.Close()
 
         translate_To_Italian()
 

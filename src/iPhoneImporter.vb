@@ -7,8 +7,8 @@ Imports PodPhone2
 ''' </summary>
 Public Class iPhoneImporter
     Private StartedHere As Boolean = False
-    Private Const filePath_ As String = "/iTunes_Control/iTunes/iTunes Library.itlp/Library.itdb"  'constant file path
-    Private Const filePath_alt As String = "/iTunes_Control/iTunes/iTunes Library.itlp/"
+    Private Const libraryItdbPath As String = "/iTunes_Control/iTunes/iTunes Library.itlp/Library.itdb"
+    Private Const itlpFolderPath As String = "/iTunes_Control/iTunes/iTunes Library.itlp/"
     Public Shared rootFromJailbreak As String = "/var/mobile/Media"
     Private Const filePath_forJailbreak As String = "/var/mobile/Media"
     Private Shared isJailbroken As Boolean = False
@@ -38,17 +38,17 @@ Public Class iPhoneImporter
         PodRip.Timer1.Stop()
         ' Finding Library.itdb at either root selects the itdb import. Otherwise the older
         ' iTunesDB file is copied.
-        If GlobalVars.thisiPhone.Exists(filePath_) Or GlobalVars.thisiPhone.Exists(filePath_forJailbreak & filePath_) Then
+        If GlobalVars.thisiPhone.Exists(libraryItdbPath) Or GlobalVars.thisiPhone.Exists(filePath_forJailbreak & libraryItdbPath) Then
             GlobalVars.isIphone3type = True
-            import01()  'run on connect
+            importItdbFiles()  'run on connect
         Else  'is Iphone 2 type
-            import02()
+            importITunesDB()
         End If
 
     End Sub
 
 
-    Private Sub Import02IphoneInfo()
+    Private Sub ImportITunesDBIphoneInfo()
 
         GlobalVars.ipod1.driveCapacity = 80000
     End Sub
@@ -61,7 +61,7 @@ Public Class iPhoneImporter
     End Sub
 
     Public Event iPhoneIsDisconnected()
-    Private Sub import02()
+    Private Sub importITunesDB()
         If File.Exists(GlobalVars.appDirectory & "iTunesDB") Then
             File.Delete(GlobalVars.appDirectory & "iTunesDB")
         End If
@@ -83,7 +83,7 @@ Public Class iPhoneImporter
         iTunesDBisLoaded = True
     End Sub
 
-    Private Sub import01()
+    Private Sub importItdbFiles()
 
         If File.Exists(GlobalVars.appDirectory & "Library.itdb") Then
             File.Delete(GlobalVars.appDirectory & "\Library.itdb")
@@ -96,17 +96,17 @@ Public Class iPhoneImporter
         End If
         ' The paths below are whole device paths, so the flag from an earlier phone must not apply.
         isJailbroken = False
-        If GlobalVars.thisiPhone.Exists(filePath_) Then
+        If GlobalVars.thisiPhone.Exists(libraryItdbPath) Then
             System.IO.Directory.CreateDirectory(GlobalVars.appDirectory)
-            copyFromPhone(filePath_, GlobalVars.appDirectory & "\Library.itdb")
-            copyFromPhone(filePath_alt & "Locations.itdb", GlobalVars.appDirectory & "\Locations.itdb")
-            copyFromPhone(filePath_alt & "Dynamic.itdb", GlobalVars.appDirectory & "\Dynamic.itdb")
+            copyFromPhone(libraryItdbPath, GlobalVars.appDirectory & "\Library.itdb")
+            copyFromPhone(itlpFolderPath & "Locations.itdb", GlobalVars.appDirectory & "\Locations.itdb")
+            copyFromPhone(itlpFolderPath & "Dynamic.itdb", GlobalVars.appDirectory & "\Dynamic.itdb")
             isJailbroken = False
-        ElseIf GlobalVars.thisiPhone.Exists(filePath_forJailbreak & filePath_) Then
+        ElseIf GlobalVars.thisiPhone.Exists(filePath_forJailbreak & libraryItdbPath) Then
             System.IO.Directory.CreateDirectory(GlobalVars.appDirectory)
-            copyFromPhone(filePath_forJailbreak & filePath_, GlobalVars.appDirectory & "\Library.itdb")
-            copyFromPhone(filePath_forJailbreak & filePath_alt & "Locations.itdb", GlobalVars.appDirectory & "\Locations.itdb")
-            copyFromPhone(filePath_forJailbreak & filePath_alt & "Dynamic.itdb", GlobalVars.appDirectory & "\Dynamic.itdb")
+            copyFromPhone(filePath_forJailbreak & libraryItdbPath, GlobalVars.appDirectory & "\Library.itdb")
+            copyFromPhone(filePath_forJailbreak & itlpFolderPath & "Locations.itdb", GlobalVars.appDirectory & "\Locations.itdb")
+            copyFromPhone(filePath_forJailbreak & itlpFolderPath & "Dynamic.itdb", GlobalVars.appDirectory & "\Dynamic.itdb")
             isJailbroken = True
         End If
         GlobalVars.iPodIsIPhone = True
@@ -144,7 +144,7 @@ Public Class iPhoneImporter
             len = iPhoneFile.Read(buffer, 0, buffer.Length)  'read block from device
             Do While len > 0
                 ' Cancellation is checked only between blocks.
-                If DLG_TransferStatus.trnasferIsCancelled = True Then
+                If DLG_TransferStatus.transferIsCancelled = True Then
                     iPhoneFile.Close()
                     fileStream.Close()
                     Return False

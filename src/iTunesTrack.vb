@@ -32,7 +32,7 @@ Public Class iTunesTrack
     Public isProtected As Boolean = False
     Public isPurchased As Boolean = False
     Public sortAlbumArtist As String
-    Public sortArtst As String
+    Public sortArtist As String
     Public sortName As String
     Public year As String = ""
     Public trackID As Integer = 0

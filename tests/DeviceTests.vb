@@ -114,7 +114,7 @@ Public Class DeviceTests
                    Assert.Equal("       9 (3.1 MB)", form.lbl_podOnlyMusic.Text)
                    Assert.Single(playlists)
                    Assert.True(playlists(0).isMaster)
-                   Assert.Equal("1A2B3C4D5E6F7081", playlists(0).PersisentID)
+                   Assert.Equal("1A2B3C4D5E6F7081", playlists(0).PersistentID)
                    Assert.Equal(New ArrayList From {100, 103}, playlists(0).ITunesTrackIDs)
                    GlobalVars.iPodisLoaded = False
                End Sub)
