@@ -430,11 +430,6 @@ Public Class DBScanner
         GlobalVars.iPodisLoaded = True
         RaiseEvent OnDBScanComplete()
 
-        Try
-        Catch ex As Exception
-
-        End Try
-
 
     End Sub
 

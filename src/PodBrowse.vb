@@ -171,7 +171,7 @@ Public Class ShowPlaylists
             trackLVitem.SubItems.Add(thisPodTrack.Stars / 20 & " of 5")
         End If
         ' For example, a Size of 4,567,890 shows as 4567.9.
-        trackLVitem.SubItems.Add(Math.Round(CDbl(thisPodTrack.Size / 1000), 1))
+        trackLVitem.SubItems.Add(Math.Round(thisPodTrack.Size / 1000, 1))
         trackLVitem.SubItems.Add(thisPodTrack.playCount)
         ' For example, item 12 becomes "00000012". Values with more digits than the width keep
         ' only their last digits.
@@ -265,7 +265,6 @@ Public Class ShowPlaylists
                 thisNode.Tag = ipod1.playlists(counter)
                 tempNodeArray(counter - 1) = thisNode
             Next
-            Dim thisNodeArray As TreeNode() = tempNodeArray
             PodRip.TreeView1.Nodes.Clear()
             Dim masterPlaylistNode As New TreeNode(ipod1.ipodName, 0, 0, tempNodeArray)
             masterPlaylistNode.Tag = ipod1.playlists(0)

@@ -36,7 +36,6 @@ Partial Public Class PodRip
     Friend WithEvents songtransfer As TransferSongs
     Friend WithEvents podFinder As PodSearch
 
-    '---USB based iPhone.....Method 1---
     Friend WithEvents findiPhone As iPhoneImporter
 
     Public WithEvents sqlDBParser As sqliteDBParser
@@ -580,7 +579,6 @@ Partial Public Class PodRip
 
                 DLG_TransferStatus.Show()
                 DLG_TransferStatus.Refresh()
-                'NEW TRANSFER CODE:
                 songtransfer = New TransferSongs()
                 songtransfer.Transfer_Checked_Songs()
             End If

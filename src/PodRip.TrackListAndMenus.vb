@@ -223,7 +223,7 @@ Partial Public Class PodRip
             ' The current movie is stopped first so the player is no longer playing the temp file
             ' that is about to be deleted and replaced.
             If Not QTPlugin3 Is Nothing AndAlso Not QTPlugin3.Movie Is Nothing Then
-                CType(QTPlugin3.Movie, QTOLibrary.IQTMovie).Stop()
+                QTPlugin3.Movie.Stop()
             End If
             If File.Exists(GlobalVars.appDirectory + "tempTrk" + fileExtension) Then
                 File.Delete(GlobalVars.appDirectory + "tempTrk" + fileExtension)

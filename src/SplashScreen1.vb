@@ -26,7 +26,6 @@ Public NotInheritable Class SplashScreen1
     Private Sub SplashScreen1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim splashVersion As Double
         splashVersion = My.Application.Info.Version.Major + (My.Application.Info.Version.Minor / 10) + (My.Application.Info.Version.Build / 100) + (My.Application.Info.Version.Revision / 1000)
-        Dim splashTime As System.Version = My.Application.Info.Version
         Version.Text = "Version " & splashVersion
         Copyright.Text = My.Application.Info.Copyright
     End Sub

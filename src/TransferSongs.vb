@@ -82,9 +82,7 @@ Public Class TransferSongs
         ' Numbers 1 to 9 get a leading zero. A track number of 0 or below leaves %n empty.
         If tempPodSong.TrackNumberInAlbum > 0 Then
             If tempPodSong.TrackNumberInAlbum < 10 Then
-                Dim str As String
-                str = "0" & tempPodSong.TrackNumberInAlbum.ToString
-                tempComputerFileSaveName = tempComputerFileSaveName.Replace("%n", str)
+                tempComputerFileSaveName = tempComputerFileSaveName.Replace("%n", "0" & tempPodSong.TrackNumberInAlbum.ToString)
             Else
                 tempComputerFileSaveName = tempComputerFileSaveName.Replace("%n", tempPodSong.TrackNumberInAlbum)
 
@@ -131,7 +129,6 @@ Public Class TransferSongs
     'Copy a single track(within loop continuously called) from the iPod to the computer
     Private Sub copyTracksFromIPOD(ByRef trackToCopy As PodMusicTrack)
 
-        Dim tempPodSong As PodMusicTrack
         Dim newSavePathAndName As String
         Dim strOriginatingFile As String
         Dim copysuccess As Boolean
@@ -142,10 +139,10 @@ Public Class TransferSongs
 
         newSavePathAndName = getNewFileSavePathAndName(trackToCopy)
 
-        Dim filename As String = (System.IO.Directory.GetParent(newSavePathAndName)).ToString
+        Dim targetFolder As String = System.IO.Directory.GetParent(newSavePathAndName).ToString
         ' This creates the subfolders that the save pattern adds.
-        If IO.Directory.Exists(filename) = False Then
-            IO.Directory.CreateDirectory(filename)
+        If IO.Directory.Exists(targetFolder) = False Then
+            IO.Directory.CreateDirectory(targetFolder)
         End If
 
         'This line is where the copy happens-----------------------------------------------------------------------
@@ -421,8 +418,7 @@ Public Class TransferSongs
             Next
         End If
 
-        Dim podTracks As PodMusicTrack() = retVal.ToArray(GetType(PodMusicTrack))
-        Return podTracks
+        Return retVal.ToArray(GetType(PodMusicTrack))
     End Function
 
     Dim doesStayImportedPlaylist As Boolean

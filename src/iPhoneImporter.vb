@@ -176,13 +176,12 @@ Public Class iPhoneImporter
         End If
 
         Dim buffer(thisLength - 1) As Byte
-        Dim success As Boolean = False
 
         If GlobalVars.thisiPhone.Exists(sourceOnPhone) Then
             GlobalVars.thisiPhone.SetCurrentDirectory("")
             Dim iPhoneFile As iPhoneFile = PodPhone2.iPhoneFile.OpenRead(GlobalVars.thisiPhone, sourceOnPhone)
 
-            Dim pos As ULong = iPhoneFile.Seek(thisOffset, SeekOrigin.Begin)
+            iPhoneFile.Seek(thisOffset, SeekOrigin.Begin)
             iPhoneFile.Read(buffer, 0, thisLength)  'read block from device
             iPhoneFile.Flush()
             iPhoneFile.Close()

@@ -1,7 +1,7 @@
 Imports System.Threading
 
 ''' <summary>
-''' J2 and J3: a device's database read into ipod1, the window filled, the unplug noticed.
+''' A device's database read into ipod1, the window filled, the unplug noticed.
 ''' </summary>
 <Collection("2 Devices")>
 Public Class DeviceTests

@@ -1,5 +1,5 @@
 ''' <summary>
-''' J13: the Help menu.
+''' The Help menu.
 ''' </summary>
 <Collection("8 Help")>
 Public Class HelpTests
@@ -40,7 +40,7 @@ Public Class HelpTests
 End Class
 
 ''' <summary>
-''' J15: File > Exit.
+''' File > Exit.
 ''' </summary>
 <Collection("9 Exit")>
 Public Class ExitTests

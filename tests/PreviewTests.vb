@@ -1,7 +1,7 @@
 Imports System.Reflection
 
 ''' <summary>
-''' J10: tracks handed to the QuickTime stand-in, copied first from the iPhone into appDirectory.
+''' Tracks handed to the QuickTime stand-in, copied first from the iPhone into appDirectory.
 ''' </summary>
 <Collection("5 Preview")>
 Public Class PreviewTests

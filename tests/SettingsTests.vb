@@ -1,5 +1,5 @@
 ''' <summary>
-''' J11, J12 and J14: the options dialog, the language dialog and the registration key.
+''' The options dialog, the language dialog and the registration key.
 ''' </summary>
 <Collection("6 Settings")>
 Public Class SettingsTests

@@ -1,7 +1,7 @@
 Imports System.Reflection
 
 ''' <summary>
-''' J4 to J7: browsing a playlist, the Show: boxes and the search, checking and sorting.
+''' Browsing a playlist, the Show: boxes and the search, checking and sorting.
 ''' </summary>
 <Collection("3 Track list")>
 Public Class TrackListTests

@@ -1,5 +1,5 @@
 ''' <summary>
-''' J8 and J9: checked tracks copied from the device, named by the pattern, imported into iTunes and
+''' Checked tracks copied from the device, named by the pattern, imported into iTunes and
 ''' its titled playlist, as an unregistered copy (the program's own state: nothing registers it).
 ''' Each test gets the device plugged in afresh.
 ''' </summary>
